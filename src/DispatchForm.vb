@@ -1,0 +1,397 @@
+Imports System.Net
+Imports System.IO
+Imports MySql.Data.MySqlClient
+
+Public Class DispatchForm
+    Public conn As MySqlConnection
+
+    Private Sub SettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SettingsToolStripMenuItem.Click
+        settings.Show()
+    End Sub
+
+    Private Sub Cad_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Text = Text + " v." + Application.ProductVersion
+
+        'news feed
+        Dim updRequest = CType(WebRequest.Create("http://dispatch.example/VCAD/news.txt"), HttpWebRequest)
+        Dim updResponse = CType(updRequest.GetResponse(), HttpWebResponse)
+
+        Dim updReq = CType(WebRequest.Create("http://dispatch.example/VCAD/news.txt"), HttpWebRequest)
+        Dim updResponses = CType(updReq.GetResponse(), HttpWebResponse)
+
+        Dim updReader = New StreamReader(updResponse.GetResponseStream())
+        Dim updReaders = New StreamReader(updResponses.GetResponseStream())
+        Dim updFullResponse = updReader.ReadToEnd()
+
+        Dim updApp = Application.ProductVersion
+        Dim updFullResponses = updReaders.ReadToEnd()
+
+
+        Label5.Text = updFullResponses
+
+
+        'Check for auto public update
+        If settings.CheckBox2.Checked = True Then
+            Timer1.Enabled = True
+        Else
+            Timer1.Enabled = False
+        End If
+        settings.CheckBox1.Checked = My.Settings.pcp
+        settings.CheckBox3.Checked = My.Settings.ucdb
+        settings.CheckBox4.Checked = My.Settings.uds
+        settings.CheckBox2.Checked = My.Settings.upc
+
+        settings.CheckBox1.Checked = My.Settings.pcp
+        settings.CheckBox3.Checked = My.Settings.ucdb
+        settings.CheckBox4.Checked = My.Settings.uds
+        settings.TextBox8.Text = My.Settings.dh
+        settings.TextBox5.Text = My.Settings.dn
+
+
+        'check if premium user
+        If settings.Label5.Text = "Premium Account" Then
+            If settings.CheckBox3.Checked = True Then
+                settings.GroupBox4.Enabled = True
+            Else
+                settings.GroupBox4.Enabled = False
+            End If
+        End If
+
+        'check if user wants to view real time public calls
+        If settings.CheckBox2.Checked = True Then
+            TabPage2.Visible = True
+        Else
+            TabPage2.Visible = False
+        End If
+
+        'connection to public database
+        'public call logs
+        Try
+            Dim conn As New MySqlConnection
+            conn.ConnectionString = "server=203.0.113.10;userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
+            Dim reader As MySqlDataReader
+            conn.Open()
+
+            Dim query As String
+
+            query = "SELECT * FROM publiccalls"
+
+            Dim da As New MySqlDataAdapter
+            Dim cmd As MySqlCommand
+
+            cmd = New MySqlCommand
+
+            cmd.CommandText = query
+            cmd.Connection = conn
+
+            da.SelectCommand = cmd
+            reader = cmd.ExecuteReader
+            ListView2.Items.Clear()
+
+            Dim item As ListViewItem
+            Do While reader.Read
+                item = New ListViewItem(reader.Item(0).ToString)
+                item.SubItems.Add(reader(1))
+                item.SubItems.Add(reader(2))
+                item.SubItems.Add(reader(3))
+                item.SubItems.Add(reader(4))
+                ListView2.Items.Add(item)
+            Loop
+
+            reader.Close()
+            conn.Close()
+        Catch ex As Exception
+            MsgBox("Public Calls could not be updated, Take a screenshot of the error below and post it on the VCAD Discord." & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "Error")
+        End Try
+
+        'personal call logs
+        Try
+            'check if user is premium
+            If settings.Label5.Text = "Free Account" Then
+
+            Else
+                Dim conn As New MySqlConnection
+                conn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
+                Dim reader As MySqlDataReader
+                conn.Open()
+
+                Dim query As String
+
+                query = "SELECT * FROM Calls"
+
+                Dim da As New MySqlDataAdapter
+                Dim cmd As MySqlCommand
+
+                cmd = New MySqlCommand
+
+                cmd.CommandText = query
+                cmd.Connection = conn
+
+                da.SelectCommand = cmd
+                reader = cmd.ExecuteReader
+                ListView1.Items.Clear()
+
+                Dim item As ListViewItem
+                Do While reader.Read
+                    item = New ListViewItem(reader.Item(1).ToString)
+                    item.SubItems.Add(reader(0))
+                    item.SubItems.Add(reader(3))
+                    item.SubItems.Add(reader(4))
+                    item.SubItems.Add(reader(2))
+                    ListView1.Items.Add(item)
+                Loop
+
+                reader.Close()
+                conn.Close()
+            End If
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub UnitsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UnitsToolStripMenuItem.Click
+        units.Show()
+    End Sub
+
+    Private Sub NewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewToolStripMenuItem.Click
+        newcall.Show()
+    End Sub
+
+    Private Sub ListView2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView2.SelectedIndexChanged
+    End Sub
+
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+
+        'public calls
+        Try
+            Dim conn As New MySqlConnection
+            conn.ConnectionString = "server=203.0.113.10;userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
+            Dim reader As MySqlDataReader
+            conn.Open()
+
+            Dim query As String
+
+            query = "SELECT * FROM publiccalls"
+
+            Dim da As New MySqlDataAdapter
+            Dim cmd As MySqlCommand
+
+            cmd = New MySqlCommand
+
+            cmd.CommandText = query
+            cmd.Connection = conn
+
+            da.SelectCommand = cmd
+            reader = cmd.ExecuteReader
+            ListView2.Items.Clear()
+
+            Dim item As ListViewItem
+            Do While reader.Read
+                item = New ListViewItem(reader.Item(0).ToString)
+                item.SubItems.Add(reader(1))
+                item.SubItems.Add(reader(2))
+                item.SubItems.Add(reader(3))
+                item.SubItems.Add(reader(4))
+                ListView2.Items.Add(item)
+            Loop
+
+            reader.Close()
+            conn.Close()
+        Catch ex As Exception
+
+        End Try
+
+        'personal calls
+        Try
+            If settings.Label5.Text = "Free Account" Then
+                Dim lvi As New ListViewItem(newcall.Label5.Text(1).ToString)
+                lvi.SubItems.Add(newcall.TextBox4.Text(0))
+                lvi.SubItems.Add(newcall.TextBox1.Text(3))
+                lvi.SubItems.Add(newcall.TextBox2.Text(4))
+                lvi.SubItems.Add(newcall.TextBox3.Text(2))
+                ListView1.Items.Add(lvi)
+            Else
+                If settings.CheckBox3.Checked = True Then
+                    Dim conn As New MySqlConnection
+                    conn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
+                    Dim reader As MySqlDataReader
+                    conn.Open()
+
+                    Dim query As String
+
+                    query = "SELECT * FROM Calls"
+
+                    Dim da As New MySqlDataAdapter
+                    Dim cmd As MySqlCommand
+
+                    cmd = New MySqlCommand
+
+                    cmd.CommandText = query
+                    cmd.Connection = conn
+
+                    da.SelectCommand = cmd
+                    reader = cmd.ExecuteReader
+                    ListView1.Items.Clear()
+
+                    Dim item As ListViewItem
+                    Do While reader.Read
+                        item = New ListViewItem(reader.Item(1).ToString)
+                        item.SubItems.Add(reader(0))
+                        item.SubItems.Add(reader(3))
+                        item.SubItems.Add(reader(4))
+                        item.SubItems.Add(reader(2))
+
+                        ListView1.Items.Add(item)
+                    Loop
+
+                    reader.Close()
+                    conn.Close()
+                Else
+                    Dim lvi As New ListViewItem(newcall.Label5.Text(1).ToString)
+                    lvi.SubItems.Add(newcall.TextBox4.Text(0))
+                    lvi.SubItems.Add(newcall.TextBox1.Text(3))
+                    lvi.SubItems.Add(newcall.TextBox2.Text(4))
+                    lvi.SubItems.Add(newcall.TextBox3.Text(2))
+                    ListView1.Items.Add(lvi)
+                End If
+            End If
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged
+    End Sub
+
+    Private Sub AddCallToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AddCallToolStripMenuItem.Click
+        newcall.Show()
+
+    End Sub
+
+    Private Sub EditSelectedCallToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditSelectedCallToolStripMenuItem.Click
+        ecall.Show()
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
+        Application.Exit()
+    End Sub
+
+    Private Sub UpdateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UpdateToolStripMenuItem.Click
+        upd.Show()
+    End Sub
+
+    Private Sub MapsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MapsToolStripMenuItem.Click
+        map.Show()
+    End Sub
+
+    Private Sub Label4_Click(sender As Object, e As EventArgs) Handles Label4.Click
+        My.Computer.Audio.Play(My.Resources.RescuePage, AudioPlayMode.WaitToComplete)
+    End Sub
+
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
+        settings.CheckBox1.Checked = My.Settings.pcp
+        settings.CheckBox3.Checked = My.Settings.ucdb
+        settings.CheckBox4.Checked = My.Settings.uds
+        settings.CheckBox1.Checked = My.Settings.pcp
+        settings.CheckBox3.Checked = My.Settings.ucdb
+        settings.CheckBox4.Checked = My.Settings.uds
+        settings.TextBox8.Text = My.Settings.dh
+        settings.TextBox5.Text = My.Settings.dn
+
+        Timer2.Stop()
+    End Sub
+
+    Private Sub SearchToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SearchToolStripMenuItem.Click
+        search.Show()
+    End Sub
+
+    Private Sub AddNewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AddNewToolStripMenuItem.Click
+        addnew.Show()
+    End Sub
+
+    Private Sub BOLOsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BOLOsToolStripMenuItem.Click
+        bolos.Show()
+    End Sub
+
+
+    Private Sub ListView1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles ListView1.MouseDoubleClick
+
+        Try
+            Dim SO = ListView1.SelectedItems(0).SubItems.Item(0).Text
+            Dim TMP = ListView1.SelectedItems(0).SubItems.Item(1).Text
+            Dim LOC = ListView1.SelectedItems(0).SubItems.Item(2).Text
+            Dim UNT = ListView1.SelectedItems(0).SubItems.Item(3).Text
+            Dim DTL = ListView1.SelectedItems(0).SubItems.Item(4).Text
+
+            MessageBox.Show("Time & Date Call Was Made: " & LOC & vbNewLine & vbNewLine & "Case Number: " & SO & vbNewLine & vbNewLine & "Call Type: " & TMP & vbNewLine & vbNewLine & "Units Involved: " & UNT & vbNewLine & vbNewLine & "Details: " & DTL, "Call Information", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub ListView2_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles ListView2.MouseDoubleClick
+        Try
+            Dim SO = ListView2.SelectedItems(0).SubItems.Item(0).Text
+            Dim TMP = ListView2.SelectedItems(0).SubItems.Item(1).Text
+            Dim LOC = ListView2.SelectedItems(0).SubItems.Item(2).Text
+            Dim UNT = ListView2.SelectedItems(0).SubItems.Item(3).Text
+            Dim DTL = ListView2.SelectedItems(0).SubItems.Item(4).Text
+
+            MessageBox.Show("Time & Date Call Was Made: " & LOC & vbNewLine & vbNewLine & "Name: " & SO & vbNewLine & vbNewLine & "Call Type: " & TMP & vbNewLine & vbNewLine & "Units Involved: " & UNT & vbNewLine & vbNewLine & "Details: " & DTL, "Call Information", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub EditToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditToolStripMenuItem.Click
+        ecall.Show()
+    End Sub
+
+    Private Sub Label5_Click(sender As Object, e As EventArgs) Handles Label5.Click
+        Process.Start("https://www.dispatch.example")
+    End Sub
+
+    Private Sub Label5_MouseHover(sender As Object, e As EventArgs) Handles Label5.MouseHover
+        Timer3.Enabled = False
+    End Sub
+
+    Private Sub Label5_MouseLeave(sender As Object, e As EventArgs) Handles Label5.MouseLeave
+        Timer3.Enabled = True
+    End Sub
+
+    Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
+        Label5.Left -= 5
+        If Label5.Left <= -Me.Width Then
+            Label5.Left = Me.Width
+        End If
+    End Sub
+
+    Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
+        Try
+            Dim updRequest = CType(WebRequest.Create("http://dispatch.example/VCAD/news.txt"), HttpWebRequest)
+            Dim updResponse = CType(updRequest.GetResponse(), HttpWebResponse)
+
+            Dim updReq = CType(WebRequest.Create("http://dispatch.example/VCAD/news.txt"), HttpWebRequest)
+            Dim updResponses = CType(updReq.GetResponse(), HttpWebResponse)
+
+            Dim updReader = New StreamReader(updResponse.GetResponseStream())
+            Dim updReaders = New StreamReader(updResponses.GetResponseStream())
+            Dim updFullResponse = updReader.ReadToEnd()
+
+            Dim updApp = Application.ProductVersion
+            Dim updFullResponses = updReaders.ReadToEnd()
+
+
+            Label5.Text = updFullResponses
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub SupportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SupportToolStripMenuItem.Click
+        MsgBox("To get support open the live chat on the VCAD website, If no one is available simply leave a message. You can also join the Discord server for support, Invite can be found on the VCAD website.", MsgBoxStyle.Information, "Support")
+        Process.Start("https://dispatch.example")
+    End Sub
+End Class

@@ -1,0 +1,135 @@
+''' <summary>
+''' Logs one call. Timer1 puts GMT time in Label5 every second, and Button1 saves the fields to the
+''' selected databases, then adds a row to cad's list.
+''' </summary>
+Public Class newcall
+
+    ''' <summary>
+    ''' Button1_Click declares its own local conn, so that handler never reads or sets this field.
+    ''' </summary>
+    Public conn As MySql.Data.MySqlClient.MySqlConnection
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Any exception skips the remaining steps and shows its message, so the list row appears only
+    ''' after every selected insert succeeds. A failed public insert still leaves the local row
+    ''' written.
+    ''' </summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Try
+            ' CheckBox3 selects the configured database, and CheckBox1 adds the public one only
+            ' alongside it. With CheckBox3 unchecked, only the public table is written.
+            If settings.CheckBox3.Checked = True Then
+                If settings.CheckBox1.Checked = True Then
+                    Dim conn As New MySql.Data.MySqlClient.MySqlConnection
+                    Dim myAdapter2 As New MySql.Data.MySqlClient.MySqlDataAdapter
+                    Dim mySelectQuery2 As String
+                    Dim myCommand2 As New MySql.Data.MySqlClient.MySqlCommand
+                    Dim myReader2 As MySql.Data.MySqlClient.MySqlDataReader
+                    ' Server, user, password and database come from settings TextBox8, 7, 6 and 5,
+                    ' in that order.
+                    conn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
+                    conn.Open()
+                    mySelectQuery2 = "INSERT INTO Calls (CaseNumber, CallType, TimeDate, UnitsInvolved, Details)VALUES (@CaseNumber, @CallType, @TimeDate, @UnitsInvolved, @Details)"
+                    myCommand2.CommandText = mySelectQuery2
+                    myCommand2.Parameters.AddWithValue("@CaseNumber", TextBox4.Text)
+                    myCommand2.Parameters.AddWithValue("@CallType", TextBox1.Text)
+                    ' TimeDate is the label's text. It reads "..." until the first tick one second
+                    ' after load, so an early click stores that.
+                    myCommand2.Parameters.AddWithValue("@TimeDate", Label5.Text)
+                    myCommand2.Parameters.AddWithValue("@UnitsInvolved", TextBox2.Text)
+                    myCommand2.Parameters.AddWithValue("@Details", TextBox3.Text)
+                    myCommand2.Connection = conn
+                    myAdapter2.SelectCommand = myCommand2
+                    myReader2 = myCommand2.ExecuteReader
+                    myReader2.Close()
+                    conn.Close()
+
+                    Dim conn2 As New MySql.Data.MySqlClient.MySqlConnection
+                    Dim myAdapter As New MySql.Data.MySqlClient.MySqlDataAdapter
+                    Dim mySelectQuery As String
+                    Dim myCommand As New MySql.Data.MySqlClient.MySqlCommand
+                    Dim myReader As MySql.Data.MySqlClient.MySqlDataReader
+                    conn2.ConnectionString = "server=203.0.113.10;userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
+                    conn2.Open()
+                    mySelectQuery = "INSERT INTO publiccalls (User, CallType, TimeDate, UnitsInvolved, Details)VALUES (@User, @CallType, @TimeDate, @UnitsInvolved, @Details)"
+                    myCommand.CommandText = mySelectQuery
+                    ' The public row has no case number. It carries cad.Label1's text as User.
+                    myCommand.Parameters.AddWithValue("@User", cad.Label1.Text)
+                    myCommand.Parameters.AddWithValue("@CallType", TextBox1.Text)
+                    myCommand.Parameters.AddWithValue("@TimeDate", Label5.Text)
+                    myCommand.Parameters.AddWithValue("@UnitsInvolved", TextBox2.Text)
+                    myCommand.Parameters.AddWithValue("@Details", TextBox3.Text)
+                    myCommand.Connection = conn2
+                    myAdapter.SelectCommand = myCommand
+                    myReader = myCommand.ExecuteReader
+                    myReader.Close()
+                    conn2.Close()
+                Else
+                    Dim conn As New MySql.Data.MySqlClient.MySqlConnection
+                    Dim myAdapter2 As New MySql.Data.MySqlClient.MySqlDataAdapter
+                    Dim mySelectQuery2 As String
+                    Dim myCommand2 As New MySql.Data.MySqlClient.MySqlCommand
+                    Dim myReader2 As MySql.Data.MySqlClient.MySqlDataReader
+                    conn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
+                    conn.Open()
+                    mySelectQuery2 = "INSERT INTO Calls (CaseNumber, CallType, TimeDate, UnitsInvolved, Details)VALUES (@CaseNumber, @CallType, @TimeDate, @UnitsInvolved, @Details)"
+                    myCommand2.CommandText = mySelectQuery2
+                    myCommand2.Parameters.AddWithValue("@CaseNumber", TextBox4.Text)
+                    myCommand2.Parameters.AddWithValue("@CallType", TextBox1.Text)
+                    myCommand2.Parameters.AddWithValue("@TimeDate", Label5.Text)
+                    myCommand2.Parameters.AddWithValue("@UnitsInvolved", TextBox2.Text)
+                    myCommand2.Parameters.AddWithValue("@Details", TextBox3.Text)
+                    myCommand2.Connection = conn
+                    myAdapter2.SelectCommand = myCommand2
+                    myReader2 = myCommand2.ExecuteReader
+                    myReader2.Close()
+                    conn.Close()
+                End If
+            Else
+                Dim conn2 As New MySql.Data.MySqlClient.MySqlConnection
+                Dim myAdapter As New MySql.Data.MySqlClient.MySqlDataAdapter
+                Dim mySelectQuery As String
+                Dim myCommand As New MySql.Data.MySqlClient.MySqlCommand
+                Dim myReader As MySql.Data.MySqlClient.MySqlDataReader
+                conn2.ConnectionString = "server=203.0.113.10;userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
+                conn2.Open()
+                mySelectQuery = "INSERT INTO publiccalls (User, CallType, TimeDate, UnitsInvolved, Details)VALUES (@User, @CallType, @TimeDate, @UnitsInvolved, @Details)"
+                myCommand.CommandText = mySelectQuery
+                myCommand.Parameters.AddWithValue("@User", cad.Label1.Text)
+                myCommand.Parameters.AddWithValue("@CallType", TextBox1.Text)
+                myCommand.Parameters.AddWithValue("@TimeDate", Label5.Text)
+                myCommand.Parameters.AddWithValue("@UnitsInvolved", TextBox2.Text)
+                myCommand.Parameters.AddWithValue("@Details", TextBox3.Text)
+                myCommand.Connection = conn2
+                myAdapter.SelectCommand = myCommand
+                myReader = myCommand.ExecuteReader
+                myReader.Close()
+                conn2.Close()
+            End If
+
+            Dim np As ListViewItem
+            np = New ListViewItem(TextBox4.Text)
+            np.SubItems.Add(TextBox1.Text)
+            ' This is local time at the click, but the databases got the GMT label text. At UTC+2,
+            ' a stored 10:00:05 shows here as 12:00:05.
+            np.SubItems.Add(My.Computer.Clock.LocalTime())
+            np.SubItems.Add(TextBox2.Text)
+            np.SubItems.Add(TextBox3.Text)
+            cad.ListView1.Items.Add(np)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        Label5.Text = My.Computer.Clock.GmtTime
+    End Sub
+
+    Private Sub Newcall_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+End Class

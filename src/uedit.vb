@@ -1,0 +1,30 @@
+''' <summary>
+''' Replaces the selected units row with the edited values.
+''' </summary>
+Public Class uedit
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        ' Create a new ListViewItem and assign it to myItem
+        Dim myItem As New ListViewItem(TextBox1.Text)
+        ' Add the SubItems
+        myItem.SubItems.Add(TextBox2.Text)
+        myItem.SubItems.Add(TextBox3.Text)
+        myItem.SubItems.Add(TextBox4.Text)
+        ' Add the item to the items collection
+        units.ListView1.Items.Add(myItem)
+
+        ' The appended item is not selected, so this removes the old row.
+        units.ListView1.SelectedItems(0).Remove() ' DELETES OLD SELECTED UNIT NOT NEEDED UNIT
+    End Sub
+
+    Private Sub Uedit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Needs a selected row; TextBox1 sits by Unit Status and TextBox3 by Unit Number.
+        Dim a As String = units.ListView1.SelectedItems(0).SubItems(0).Text
+        Dim b As String = units.ListView1.SelectedItems(0).SubItems(1).Text
+        Dim c As String = units.ListView1.SelectedItems(0).SubItems(2).Text
+        Dim d As String = units.ListView1.SelectedItems(0).SubItems(3).Text
+        TextBox1.Text = a
+        TextBox2.Text = b
+        TextBox3.Text = c
+        TextBox4.Text = d
+    End Sub
+End Class
