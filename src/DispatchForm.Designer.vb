@@ -377,6 +377,7 @@ Partial Class DispatchForm
         '
         'Timer4
         '
+        Me.Timer4.Enabled = True
         Me.Timer4.Interval = 60000
         '
         'SupportToolStripMenuItem

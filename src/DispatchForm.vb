@@ -30,6 +30,7 @@ Public Class DispatchForm
         Label5.Text = updFullResponses
 
 
+        settings.CheckBox2.Checked = My.Settings.upc
         'Check for auto public update
         If settings.CheckBox2.Checked = True Then
             Timer1.Enabled = True
@@ -39,7 +40,6 @@ Public Class DispatchForm
         settings.CheckBox1.Checked = My.Settings.pcp
         settings.CheckBox3.Checked = My.Settings.ucdb
         settings.CheckBox4.Checked = My.Settings.uds
-        settings.CheckBox2.Checked = My.Settings.upc
 
         settings.CheckBox1.Checked = My.Settings.pcp
         settings.CheckBox3.Checked = My.Settings.ucdb
@@ -68,7 +68,7 @@ Public Class DispatchForm
         'public call logs
         Try
             Dim conn As New MySqlConnection
-            conn.ConnectionString = "server=203.0.113.10;userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
+            conn.ConnectionString = "server=" & My.Settings.pdh & ";userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
             Dim reader As MySqlDataReader
             conn.Open()
 
@@ -166,7 +166,7 @@ Public Class DispatchForm
         'public calls
         Try
             Dim conn As New MySqlConnection
-            conn.ConnectionString = "server=203.0.113.10;userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
+            conn.ConnectionString = "server=" & My.Settings.pdh & ";userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
             Dim reader As MySqlDataReader
             conn.Open()
 
@@ -283,7 +283,7 @@ Public Class DispatchForm
     End Sub
 
     Private Sub MapsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MapsToolStripMenuItem.Click
-        map.Show()
+        MapForm.Show()
     End Sub
 
     Private Sub Label4_Click(sender As Object, e As EventArgs) Handles Label4.Click

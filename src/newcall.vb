@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Logs one call. Timer1 puts GMT time in Label5 every second, and Button1 saves the fields to the
-''' selected databases, then adds a row to cad's list.
+''' selected databases, then adds a row to DispatchForm's list.
 ''' </summary>
 Public Class newcall
 
@@ -53,12 +53,12 @@ Public Class newcall
                     Dim mySelectQuery As String
                     Dim myCommand As New MySql.Data.MySqlClient.MySqlCommand
                     Dim myReader As MySql.Data.MySqlClient.MySqlDataReader
-                    conn2.ConnectionString = "server=203.0.113.10;userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
+                    conn2.ConnectionString = "server=" & My.Settings.pdh & ";userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
                     conn2.Open()
                     mySelectQuery = "INSERT INTO publiccalls (User, CallType, TimeDate, UnitsInvolved, Details)VALUES (@User, @CallType, @TimeDate, @UnitsInvolved, @Details)"
                     myCommand.CommandText = mySelectQuery
-                    ' The public row has no case number. It carries cad.Label1's text as User.
-                    myCommand.Parameters.AddWithValue("@User", cad.Label1.Text)
+                    ' The public row has no case number. It carries DispatchForm.Label1's text as User.
+                    myCommand.Parameters.AddWithValue("@User", DispatchForm.Label1.Text)
                     myCommand.Parameters.AddWithValue("@CallType", TextBox1.Text)
                     myCommand.Parameters.AddWithValue("@TimeDate", Label5.Text)
                     myCommand.Parameters.AddWithValue("@UnitsInvolved", TextBox2.Text)
@@ -95,11 +95,11 @@ Public Class newcall
                 Dim mySelectQuery As String
                 Dim myCommand As New MySql.Data.MySqlClient.MySqlCommand
                 Dim myReader As MySql.Data.MySqlClient.MySqlDataReader
-                conn2.ConnectionString = "server=203.0.113.10;userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
+                conn2.ConnectionString = "server=" & My.Settings.pdh & ";userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
                 conn2.Open()
                 mySelectQuery = "INSERT INTO publiccalls (User, CallType, TimeDate, UnitsInvolved, Details)VALUES (@User, @CallType, @TimeDate, @UnitsInvolved, @Details)"
                 myCommand.CommandText = mySelectQuery
-                myCommand.Parameters.AddWithValue("@User", cad.Label1.Text)
+                myCommand.Parameters.AddWithValue("@User", DispatchForm.Label1.Text)
                 myCommand.Parameters.AddWithValue("@CallType", TextBox1.Text)
                 myCommand.Parameters.AddWithValue("@TimeDate", Label5.Text)
                 myCommand.Parameters.AddWithValue("@UnitsInvolved", TextBox2.Text)
@@ -119,7 +119,7 @@ Public Class newcall
             np.SubItems.Add(My.Computer.Clock.LocalTime())
             np.SubItems.Add(TextBox2.Text)
             np.SubItems.Add(TextBox3.Text)
-            cad.ListView1.Items.Add(np)
+            DispatchForm.ListView1.Items.Add(np)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
