@@ -65,10 +65,10 @@ PIDS+=($!)
 export http_proxy=http://127.0.0.1:$WEB_PORT
 
 if [ -z "${DISPLAY:-}" ] || [ "$CMD" = test ]; then
-  Xvfb :87 -screen 0 1280x800x24 -nolisten tcp >/dev/null 2>&1 &
+  Xvfb -displayfd 3 -screen 0 1280x800x24 -nolisten tcp 3>"$RUN/display" >/dev/null 2>&1 &
   PIDS+=($!)
-  export DISPLAY=:87
-  sleep 1
+  for _ in $(seq 100); do [ -s "$RUN/display" ] && break; sleep 0.1; done
+  export DISPLAY=:$(cat "$RUN/display")
 fi
 
 if [ "$CMD" = test ]; then
@@ -86,7 +86,7 @@ else
   # Mono takes no user-setting values from VCAD.exe.config, only from the user.config that the
   # program saves (its folder is named after the SHA-1 of the program's location): both get them.
   HASH=$(printf %s "file://$EXE" | sha1sum | cut -c1-40)
-  USERCFG=${XDG_DATA_HOME:-$HOME/.local/share}/VCAD/VCAD_Url_$HASH/1.0.0.0/user.config
+  USERCFG=${XDG_DATA_HOME:-$HOME/.local/share}/VCAD/VCAD.exe_Url_$HASH/user.config
   [ -f "$USERCFG" ] || { mkdir -p "$(dirname "$USERCFG")"; cp "$EXE.config" "$USERCFG"; }
   for s in pdh=127.0.0.1 dh=127.0.0.1 dn=vcad; do
     sed -i "/name=\"${s%%=*}\"/,/<\/setting>/ s|<value.*|<value>${s#*=}</value>|" "$EXE.config" "$USERCFG"

@@ -30,6 +30,7 @@ Partial Class bolos
         Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.AddToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RemoveSelectedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.MenuStrip1.SuspendLayout()
@@ -66,7 +67,7 @@ Partial Class bolos
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddToolStripMenuItem, Me.RemoveSelectedToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(592, 24)
@@ -79,8 +80,15 @@ Partial Class bolos
         Me.AddToolStripMenuItem.Size = New System.Drawing.Size(41, 20)
         Me.AddToolStripMenuItem.Text = "Add"
         '
+        'RemoveSelectedToolStripMenuItem
+        '
+        Me.RemoveSelectedToolStripMenuItem.Name = "RemoveSelectedToolStripMenuItem"
+        Me.RemoveSelectedToolStripMenuItem.Size = New System.Drawing.Size(106, 20)
+        Me.RemoveSelectedToolStripMenuItem.Text = "Remove Selected"
+        '
         'Timer1
         '
+        Me.Timer1.Enabled = True
         Me.Timer1.Interval = 60000
         '
         'TextBox1
@@ -119,6 +127,7 @@ Partial Class bolos
     Friend WithEvents ColumnHeader3 As ColumnHeader
     Friend WithEvents MenuStrip1 As MenuStrip
     Friend WithEvents AddToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RemoveSelectedToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents Timer1 As Timer
     Friend WithEvents TextBox1 As TextBox
 End Class

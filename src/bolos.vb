@@ -72,7 +72,7 @@ Public Class bolos
         End Try
     End Sub
 
-    Private Sub RemoveSelectedToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RemoveSelectedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RemoveSelectedToolStripMenuItem.Click
         Try
             ' Under "Free Account" the row is removed from the list only, and the database is left
             ' untouched.

@@ -26,6 +26,7 @@ Module Program
                 context.Response.StatusCode = 404
                 body = Encoding.UTF8.GetBytes("Not found")
             End If
+            context.Response.KeepAlive = False
             context.Response.ContentLength64 = body.Length
             context.Response.OutputStream.Write(body, 0, body.Length)
             context.Response.Close()
