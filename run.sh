@@ -62,6 +62,7 @@ WEB=$ROOT/stubs/website
 if [ "$CMD" = test ]; then cp -r stubs/website/VCAD "$RUN/"; WEB=$RUN; fi
 mono "$RUN/website/website.exe" $WEB_PORT "$WEB" >"$RUN/website.log" 2>&1 &
 PIDS+=($!)
+for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/$WEB_PORT) 2>/dev/null && break; sleep 0.2; done
 export http_proxy=http://127.0.0.1:$WEB_PORT
 
 if [ -z "${DISPLAY:-}" ] || [ "$CMD" = test ]; then
