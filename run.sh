@@ -84,13 +84,23 @@ if [ "$CMD" = test ]; then
   exit $status
 else
   EXE=$ROOT/src/bin/Release/net48/VCAD.exe
+  SETTINGS=(pdh=127.0.0.1 dh=127.0.0.1 dn=vcad)
+  for s in "${SETTINGS[@]}"; do
+    sed -i "/name=\"${s%%=*}\"/,/<\/setting>/ s|<value.*|<value>${s#*=}</value>|" "$EXE.config"
+  done
   # Mono takes no user-setting values from VCAD.exe.config, only from the user.config that the
-  # program saves (its folder is named after the SHA-1 of the program's location): both get them.
+  # program saves (its folder is named after the SHA-1 of the program's location). Mono saves an
+  # empty userSettings over it, so it is written afresh on every start.
   HASH=$(printf %s "file://$EXE" | sha1sum | cut -c1-40)
   USERCFG=${XDG_DATA_HOME:-$HOME/.local/share}/VCAD/VCAD.exe_Url_$HASH/user.config
-  [ -f "$USERCFG" ] || { mkdir -p "$(dirname "$USERCFG")"; cp "$EXE.config" "$USERCFG"; }
-  for s in pdh=127.0.0.1 dh=127.0.0.1 dn=vcad; do
-    sed -i "/name=\"${s%%=*}\"/,/<\/setting>/ s|<value.*|<value>${s#*=}</value>|" "$EXE.config" "$USERCFG"
-  done
+  mkdir -p "$(dirname "$USERCFG")"
+  {
+    echo '<?xml version="1.0" encoding="utf-8"?>'
+    echo '<configuration><userSettings><VCAD.My.MySettings>'
+    for s in "${SETTINGS[@]}"; do
+      echo "<setting name=\"${s%%=*}\" serializeAs=\"String\"><value>${s#*=}</value></setting>"
+    done
+    echo '</VCAD.My.MySettings></userSettings></configuration>'
+  } >"$USERCFG"
   mono "$EXE"
 fi

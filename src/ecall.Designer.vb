@@ -74,7 +74,7 @@ Partial Class ecall
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(67, 13)
         Me.Label3.TabIndex = 4
-        Me.Label3.Text = "Time & Date"
+        Me.Label3.Text = "Time && Date"
         '
         'TextBox3
         '
