@@ -13,6 +13,7 @@ Public Class DispatchForm
         Text = Text + " v." + Application.ProductVersion
 
         'news feed
+        Try
         Dim updRequest = CType(WebRequest.Create("http://dispatch.example/VCAD/news.txt"), HttpWebRequest)
         Dim updResponse = CType(updRequest.GetResponse(), HttpWebResponse)
 
@@ -25,9 +26,14 @@ Public Class DispatchForm
 
         Dim updApp = Application.ProductVersion
         Dim updFullResponses = updReaders.ReadToEnd()
+        updReader.Close()
+        updReaders.Close()
 
 
         Label5.Text = updFullResponses
+        Catch ex As Exception
+
+        End Try
 
 
         settings.CheckBox2.Checked = My.Settings.upc
@@ -67,7 +73,7 @@ Public Class DispatchForm
         'connection to public database
         'public call logs
         Try
-            Dim conn As New MySqlConnection
+            Using conn As New MySqlConnection
             conn.ConnectionString = "server=" & My.Settings.pdh & ";userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
             Dim reader As MySqlDataReader
             conn.Open()
@@ -91,15 +97,16 @@ Public Class DispatchForm
             Dim item As ListViewItem
             Do While reader.Read
                 item = New ListViewItem(reader.Item(0).ToString)
-                item.SubItems.Add(reader(1))
-                item.SubItems.Add(reader(2))
-                item.SubItems.Add(reader(3))
-                item.SubItems.Add(reader(4))
+                item.SubItems.Add(reader(1).ToString)
+                item.SubItems.Add(reader(2).ToString)
+                item.SubItems.Add(reader(3).ToString)
+                item.SubItems.Add(reader(4).ToString)
                 ListView2.Items.Add(item)
             Loop
 
             reader.Close()
             conn.Close()
+            End Using
         Catch ex As Exception
             MsgBox("Public Calls could not be updated, Take a screenshot of the error below and post it on the VCAD Discord." & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "Error")
         End Try
@@ -110,7 +117,7 @@ Public Class DispatchForm
             If settings.Label5.Text = "Free Account" Then
 
             Else
-                Dim conn As New MySqlConnection
+                Using conn As New MySqlConnection
                 conn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
                 Dim reader As MySqlDataReader
                 conn.Open()
@@ -134,18 +141,21 @@ Public Class DispatchForm
                 Dim item As ListViewItem
                 Do While reader.Read
                     item = New ListViewItem(reader.Item(1).ToString)
-                    item.SubItems.Add(reader(0))
-                    item.SubItems.Add(reader(3))
-                    item.SubItems.Add(reader(4))
-                    item.SubItems.Add(reader(2))
+                    item.SubItems.Add(reader(0).ToString)
+                    item.SubItems.Add(reader(3).ToString)
+                    item.SubItems.Add(reader(4).ToString)
+                    item.SubItems.Add(reader(2).ToString)
                     ListView1.Items.Add(item)
                 Loop
 
                 reader.Close()
                 conn.Close()
+                End Using
             End If
         Catch ex As Exception
-
+            If settings.CheckBox3.Checked = True Then
+                MsgBox("Personal Calls could not be loaded." & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "Error")
+            End If
         End Try
 
     End Sub
@@ -165,7 +175,7 @@ Public Class DispatchForm
 
         'public calls
         Try
-            Dim conn As New MySqlConnection
+            Using conn As New MySqlConnection
             conn.ConnectionString = "server=" & My.Settings.pdh & ";userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
             Dim reader As MySqlDataReader
             conn.Open()
@@ -189,15 +199,16 @@ Public Class DispatchForm
             Dim item As ListViewItem
             Do While reader.Read
                 item = New ListViewItem(reader.Item(0).ToString)
-                item.SubItems.Add(reader(1))
-                item.SubItems.Add(reader(2))
-                item.SubItems.Add(reader(3))
-                item.SubItems.Add(reader(4))
+                item.SubItems.Add(reader(1).ToString)
+                item.SubItems.Add(reader(2).ToString)
+                item.SubItems.Add(reader(3).ToString)
+                item.SubItems.Add(reader(4).ToString)
                 ListView2.Items.Add(item)
             Loop
 
             reader.Close()
             conn.Close()
+            End Using
         Catch ex As Exception
 
         End Try
@@ -213,7 +224,7 @@ Public Class DispatchForm
                 ListView1.Items.Add(lvi)
             Else
                 If settings.CheckBox3.Checked = True Then
-                    Dim conn As New MySqlConnection
+                    Using conn As New MySqlConnection
                     conn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
                     Dim reader As MySqlDataReader
                     conn.Open()
@@ -237,16 +248,17 @@ Public Class DispatchForm
                     Dim item As ListViewItem
                     Do While reader.Read
                         item = New ListViewItem(reader.Item(1).ToString)
-                        item.SubItems.Add(reader(0))
-                        item.SubItems.Add(reader(3))
-                        item.SubItems.Add(reader(4))
-                        item.SubItems.Add(reader(2))
+                        item.SubItems.Add(reader(0).ToString)
+                        item.SubItems.Add(reader(3).ToString)
+                        item.SubItems.Add(reader(4).ToString)
+                        item.SubItems.Add(reader(2).ToString)
 
                         ListView1.Items.Add(item)
                     Loop
 
                     reader.Close()
                     conn.Close()
+                    End Using
                 Else
                     Dim lvi As New ListViewItem(newcall.Label5.Text(1).ToString)
                     lvi.SubItems.Add(newcall.TextBox4.Text(0))
@@ -382,6 +394,8 @@ Public Class DispatchForm
 
             Dim updApp = Application.ProductVersion
             Dim updFullResponses = updReaders.ReadToEnd()
+            updReader.Close()
+            updReaders.Close()
 
 
             Label5.Text = updFullResponses

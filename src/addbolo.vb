@@ -8,7 +8,7 @@ Public Class addbolo
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Try
             Dim time As String = My.Computer.Clock.GmtTime
-            Dim MyConn As New MySqlConnection
+            Using MyConn As New MySqlConnection
             Dim MyCommand As New MySqlCommand
             MyConn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
             MyConn.Open()
@@ -19,6 +19,7 @@ Public Class addbolo
             MyCommand.Connection = MyConn
             MyCommand.ExecuteNonQuery()
             MyConn.Close()
+            End Using
 
             Dim lstAll As New ListViewItem(time)
             lstAll.SubItems.Add(TextBox1.Text)

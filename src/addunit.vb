@@ -6,7 +6,7 @@ Imports MySql.Data.MySqlClient
 Public Class addunit
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Try
-            Dim mysqlconn As New MySqlConnection
+            Using mysqlconn As New MySqlConnection
             mysqlconn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";" _
             & "password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
             mysqlconn.Open()
@@ -20,6 +20,7 @@ Public Class addunit
             command.Connection = mysqlconn
             command.ExecuteNonQuery()
             mysqlconn.Close()
+            End Using
 
             Dim myItem As New ListViewItem(TextBox1.Text)
             myItem.SubItems.Add(TextBox2.Text)

@@ -3,7 +3,7 @@ Imports MySql.Data.MySqlClient
 Public Class bolos
     Private Sub Bolos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            Dim MyConn As New MySqlConnection
+            Using MyConn As New MySqlConnection
             Dim MyDA As New MySqlDataAdapter
             Dim MySQLSelect As String
             Dim MyCommand As New MySqlCommand
@@ -25,14 +25,15 @@ Public Class bolos
                 ' Columns are read by position from SELECT *, so the table's first three columns
                 ' must be the issue time, the issuer and the details, in that order.
                 Dim lstAll As New ListViewItem(MyReader(0).ToString)
-                lstAll.SubItems.Add(MyReader(1))
-                lstAll.SubItems.Add(MyReader(2))
+                lstAll.SubItems.Add(MyReader(1).ToString)
+                lstAll.SubItems.Add(MyReader(2).ToString)
                 ListView1.Items.Add(lstAll)
             End While
             MyReader.Close()
             MyConn.Close()
+            End Using
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -45,7 +46,7 @@ Public Class bolos
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Try
-            Dim MyConn As New MySqlConnection
+            Using MyConn As New MySqlConnection
             Dim MyDA As New MySqlDataAdapter
             Dim MySQLSelect As String
             Dim MyCommand As New MySqlCommand
@@ -61,12 +62,13 @@ Public Class bolos
             ListView1.Items.Clear()
             While MyReader.Read
                 Dim lstAll As New ListViewItem(MyReader(0).ToString)
-                lstAll.SubItems.Add(MyReader(1))
-                lstAll.SubItems.Add(MyReader(2))
+                lstAll.SubItems.Add(MyReader(1).ToString)
+                lstAll.SubItems.Add(MyReader(2).ToString)
                 ListView1.Items.Add(lstAll)
             End While
             MyReader.Close()
             MyConn.Close()
+            End Using
         Catch ex As Exception
 
         End Try
@@ -81,24 +83,26 @@ Public Class bolos
                 ListView1.Items.RemoveAt(ListView1.SelectedIndices.Item(0))
                 TextBox1.Text = ""
             Else
-                Dim MyConn As New MySqlConnection
+                Using MyConn As New MySqlConnection
                 Dim MyDA As New MySqlDataAdapter
                 Dim MySQLSelect As String
                 Dim MyCommand As New MySqlCommand
                 Dim MyReader As MySqlDataReader
                 MyConn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
-                ' Matches on the Details text alone, so every row with identical details is
-                ' deleted together.
-                MySQLSelect = "DELETE FROM BOLOs WHERE Details = @details"
+                ' Matches the selected row's time, issuer and details, and deletes that one row.
+                MySQLSelect = "DELETE FROM BOLOs WHERE TimeDate = @time AND IssuedBy = @issuedby AND Details = @details LIMIT 1"
                 MyConn.Open()
 
                 MyCommand.CommandText = MySQLSelect
                 ' TextBox1 is hidden and holds the Details of the selected row, copied there when
                 ' the selection changes.
                 MyCommand.Parameters.AddWithValue("@details", TextBox1.Text)
+                MyCommand.Parameters.AddWithValue("@time", ListView1.SelectedItems(0).SubItems(0).Text)
+                MyCommand.Parameters.AddWithValue("@issuedby", ListView1.SelectedItems(0).SubItems(1).Text)
                 MyCommand.Connection = MyConn
                 MyDA.SelectCommand = MyCommand
                 MyReader = MyCommand.ExecuteReader()
+                End Using
 
                 ' The list row is removed only after the DELETE has run, so a failed open or
                 ' delete skips this line and leaves the row shown.
@@ -132,22 +136,25 @@ Public Class bolos
         Try
             If MessageBox.Show("Time & Date BOLO Was issued: " & time & vbNewLine & vbNewLine & "BOLO Issued By: " & issuedby & vbNewLine & vbNewLine & "Details Of BOLO: " & details & vbNewLine & vbNewLine & "To delete this BOLO, Click YES, Otherwise, Click NO.", "BOLO Information", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
 
-                Dim MyConn As New MySqlConnection
+                Using MyConn As New MySqlConnection
                 Dim MyDA As New MySqlDataAdapter
                 Dim MySQLSelect As String
                 Dim MyCommand As New MySqlCommand
                 Dim MyReader As MySqlDataReader
                 MyConn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
-                MySQLSelect = "DELETE FROM BOLOs WHERE Details = @details"
+                MySQLSelect = "DELETE FROM BOLOs WHERE TimeDate = @time AND IssuedBy = @issuedby AND Details = @details LIMIT 1"
                 MyConn.Open()
 
                 MyCommand.CommandText = MySQLSelect
                 ' TextBox1 was set when the row was selected before the double-click, so it holds
                 ' that row's details.
                 MyCommand.Parameters.AddWithValue("@details", TextBox1.Text)
+                MyCommand.Parameters.AddWithValue("@time", time)
+                MyCommand.Parameters.AddWithValue("@issuedby", issuedby)
                 MyCommand.Connection = MyConn
                 MyDA.SelectCommand = MyCommand
                 MyReader = MyCommand.ExecuteReader()
+                End Using
 
                 ListView1.Items.RemoveAt(ListView1.SelectedIndices.Item(0))
 
@@ -157,7 +164,7 @@ Public Class bolos
 
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

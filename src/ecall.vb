@@ -22,7 +22,7 @@ Public Class ecall
             ' With no row selected this throws before anything is written.
             Dim oldItem As ListViewItem = DispatchForm.ListView1.SelectedItems(0)
             If settings.CheckBox3.Checked = True Then
-                Dim conn As New MySqlConnection
+                Using conn As New MySqlConnection
                 Dim myCommand As New MySqlCommand
                 conn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
                 conn.Open()
@@ -36,6 +36,7 @@ Public Class ecall
                 myCommand.Connection = conn
                 myCommand.ExecuteNonQuery()
                 conn.Close()
+                End Using
             End If
 
             Dim myItem As New ListViewItem(TextBox1.Text)

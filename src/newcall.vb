@@ -24,7 +24,7 @@ Public Class newcall
             ' alongside it. With CheckBox3 unchecked, only the public table is written.
             If settings.CheckBox3.Checked = True Then
                 If settings.CheckBox1.Checked = True Then
-                    Dim conn As New MySql.Data.MySqlClient.MySqlConnection
+                    Using conn As New MySql.Data.MySqlClient.MySqlConnection
                     Dim myAdapter2 As New MySql.Data.MySqlClient.MySqlDataAdapter
                     Dim mySelectQuery2 As String
                     Dim myCommand2 As New MySql.Data.MySqlClient.MySqlCommand
@@ -37,8 +37,7 @@ Public Class newcall
                     myCommand2.CommandText = mySelectQuery2
                     myCommand2.Parameters.AddWithValue("@CaseNumber", TextBox4.Text)
                     myCommand2.Parameters.AddWithValue("@CallType", TextBox1.Text)
-                    ' TimeDate is the label's text. It reads "..." until the first tick one second
-                    ' after load, so an early click stores that.
+                    ' TimeDate is the label's text, the GMT time that load and each tick put there.
                     myCommand2.Parameters.AddWithValue("@TimeDate", Label5.Text)
                     myCommand2.Parameters.AddWithValue("@UnitsInvolved", TextBox2.Text)
                     myCommand2.Parameters.AddWithValue("@Details", TextBox3.Text)
@@ -47,8 +46,9 @@ Public Class newcall
                     myReader2 = myCommand2.ExecuteReader
                     myReader2.Close()
                     conn.Close()
+                    End Using
 
-                    Dim conn2 As New MySql.Data.MySqlClient.MySqlConnection
+                    Using conn2 As New MySql.Data.MySqlClient.MySqlConnection
                     Dim myAdapter As New MySql.Data.MySqlClient.MySqlDataAdapter
                     Dim mySelectQuery As String
                     Dim myCommand As New MySql.Data.MySqlClient.MySqlCommand
@@ -68,8 +68,9 @@ Public Class newcall
                     myReader = myCommand.ExecuteReader
                     myReader.Close()
                     conn2.Close()
+                    End Using
                 Else
-                    Dim conn As New MySql.Data.MySqlClient.MySqlConnection
+                    Using conn As New MySql.Data.MySqlClient.MySqlConnection
                     Dim myAdapter2 As New MySql.Data.MySqlClient.MySqlDataAdapter
                     Dim mySelectQuery2 As String
                     Dim myCommand2 As New MySql.Data.MySqlClient.MySqlCommand
@@ -88,9 +89,10 @@ Public Class newcall
                     myReader2 = myCommand2.ExecuteReader
                     myReader2.Close()
                     conn.Close()
+                    End Using
                 End If
             Else
-                Dim conn2 As New MySql.Data.MySqlClient.MySqlConnection
+                Using conn2 As New MySql.Data.MySqlClient.MySqlConnection
                 Dim myAdapter As New MySql.Data.MySqlClient.MySqlDataAdapter
                 Dim mySelectQuery As String
                 Dim myCommand As New MySql.Data.MySqlClient.MySqlCommand
@@ -109,6 +111,7 @@ Public Class newcall
                 myReader = myCommand.ExecuteReader
                 myReader.Close()
                 conn2.Close()
+                End Using
             End If
 
             Dim np As ListViewItem
@@ -130,6 +133,6 @@ Public Class newcall
     End Sub
 
     Private Sub Newcall_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-
+        Label5.Text = My.Computer.Clock.GmtTime
     End Sub
 End Class

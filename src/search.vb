@@ -6,7 +6,7 @@ Imports MySql.Data.MySqlClient
 Public Class search
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Try
-            Dim conn As New MySqlConnection
+            Using conn As New MySqlConnection
             conn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
             Dim reader As MySqlDataReader
             conn.Open()
@@ -22,15 +22,16 @@ Public Class search
             Dim item As ListViewItem
             Do While reader.Read
                 item = New ListViewItem(reader.Item(1).ToString)
-                item.SubItems.Add(reader(0))
-                item.SubItems.Add(reader(3))
-                item.SubItems.Add(reader(4))
-                item.SubItems.Add(reader(2))
+                item.SubItems.Add(reader(0).ToString)
+                item.SubItems.Add(reader(3).ToString)
+                item.SubItems.Add(reader(4).ToString)
+                item.SubItems.Add(reader(2).ToString)
                 ListView1.Items.Add(item)
             Loop
 
             reader.Close()
             conn.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -14,6 +14,8 @@ Public Class uedit
 
         ' The appended item is not selected, so this removes the old row.
         units.ListView1.SelectedItems(0).Remove() ' DELETES OLD SELECTED UNIT NOT NEEDED UNIT
+        ' The new row takes the selection, so a second Edit replaces it in turn.
+        myItem.Selected = True
     End Sub
 
     Private Sub Uedit_Load(sender As Object, e As EventArgs) Handles MyBase.Load

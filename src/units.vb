@@ -35,8 +35,7 @@ Public Class units
 
     Private Sub Units_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            Dim mysqlconn As MySqlConnection
-            mysqlconn = New MySqlConnection
+            Using mysqlconn As New MySqlConnection
             ' Read from the settings form each time this form loads.
             mysqlconn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";" _
             & "password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
@@ -64,14 +63,13 @@ Public Class units
             'FOLLOWING LOOP ADDS TEXT TO LIST FOR THE LISTVIEW1
             While reader.Read()
                 Dim StrQuery As ListViewItem
-                ' Only column 0 goes through ToString; columns 1 to 3 are converted implicitly, so
-                ' a NULL there throws and ends loading in the catch below.
+                ' Each column goes through ToString, so a NULL shows as an empty cell.
                 StrQuery = New ListViewItem(reader(0).ToString) ' STRQUERY COMMAND WILL POPULATE CID COLUMNN TIEM WILL BE REPEATED AS NEW STRQUERY.SUBITEMS.ADD ($Column) FOR ADDITIONAL COLUMNS
 
                 'FOLLOWING COMMAND READ THE CONTENTS OF COLUMN 1 CELL FOR STRQUERY ITEM
-                StrQuery.SubItems.Add(reader(1)) 'CODE ADDS EACH ROWS COLUMN 2 ITEM TO CREATE NEW ROW
-                StrQuery.SubItems.Add(reader(2)) 'COLUMN 3 READ 
-                StrQuery.SubItems.Add(reader(3)) 'COLUMN 4 READ
+                StrQuery.SubItems.Add(reader(1).ToString) 'CODE ADDS EACH ROWS COLUMN 2 ITEM TO CREATE NEW ROW
+                StrQuery.SubItems.Add(reader(2).ToString) 'COLUMN 3 READ 
+                StrQuery.SubItems.Add(reader(3).ToString) 'COLUMN 4 READ
 
                 ListView1.Items.Add(StrQuery)
 
@@ -80,6 +78,7 @@ Public Class units
             reader.Close()
             'following closes database after read
             mysqlconn.Close()
+            End Using
 
         Catch ex As Exception
             ' Rows added before a failure stay in the list.

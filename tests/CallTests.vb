@@ -41,6 +41,16 @@ Public Class CallTests
         Assert.Equal(2, main.ListView1.Items.Count)
     End Sub
 
+    <Fact>
+    Public Sub PrivateCallsThatCannotBeLoadedSaySoAndLeaveNoConnectionOpen()
+        My.Settings.ucdb = True
+        My.Settings.dn = "information_schema"
+        My.Forms.settings.Label5.Text = "Premium Account"
+        Dim main As DispatchForm = Nothing
+        Assert.Equal({"Error"}, Answering("OK", Sub() main = StartMain()))
+        Assert.Equal(0, ConnectionsLeftOpen(Sub() Tick(main.Timer1)))
+    End Sub
+
     <Theory>
     <InlineData(False)>
     <InlineData(True)>

@@ -55,6 +55,36 @@ Public MustInherit Class FormTest
         GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(timer, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Runs an action, answers each message box that it shows with the button of that
+    ''' text, and returns the boxes' captions.</summary>
+    Protected Shared Function Answering(reply As String, action As Action) As List(Of String)
+        Dim captions As New List(Of String)
+        Using answerer As New Timer With {.Interval = 100}
+            AddHandler answerer.Tick, Sub()
+                                          For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                              captions.Add(box.Text)
+                                              box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = reply).PerformClick()
+                                          Next
+                                      End Sub
+            answerer.Start()
+            action()
+        End Using
+        Return captions
+    End Function
+
+    ''' <summary>How many more database connections are open after the action than before it,
+    ''' the pool's idle ones left out.</summary>
+    Protected Shared Function ConnectionsLeftOpen(action As Action) As Integer
+        Dim count = Function()
+                        MySqlConnection.ClearAllPools()
+                        Threading.Thread.Sleep(200)
+                        Return CInt(Sql("SELECT COUNT(*) FROM information_schema.PROCESSLIST").Single())
+                    End Function
+        Dim before = count()
+        action()
+        Return count() - before
+    End Function
+
     ''' <summary>The path of a file that the website stand-in serves under /VCAD/.</summary>
     Protected Shared Function WebFile(name As String) As String
         Return Path.Combine(Environment.GetEnvironmentVariable("VCAD_WEB_ROOT"), "VCAD", name)

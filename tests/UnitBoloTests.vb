@@ -15,7 +15,10 @@ Public Class UnitBoloTests
 
     <Fact>
     Public Sub UnitsLoadFromTheTable()
-        Assert.Equal({"Available|Patrol|1-ADAM-12|Reed"}, Rows(OpenUnits().ListView1))
+        Sql("INSERT INTO Units VALUES ('Busy', 'Traffic', '2-LINCOLN-5', NULL)")
+        Dim list As ListView = Nothing
+        Assert.Empty(Answering("OK", Sub() list = OpenUnits().ListView1))
+        Assert.Equal({"Busy|Traffic|2-LINCOLN-5|", "Available|Patrol|1-ADAM-12|Reed"}, Rows(list))
     End Sub
 
     <Fact>
@@ -45,6 +48,9 @@ Public Class UnitBoloTests
         edit.TextBox1.Text = "Out Of Service"
         edit.Button1.PerformClick()
         Assert.Equal({"Busy|Traffic|2-LINCOLN-5|Malloy", "Out Of Service|Patrol|1-ADAM-12|Reed"}, Rows(form.ListView1))
+        edit.TextBox1.Text = "Available"
+        edit.Button1.PerformClick()
+        Assert.Equal({"Busy|Traffic|2-LINCOLN-5|Malloy", "Available|Patrol|1-ADAM-12|Reed"}, Rows(form.ListView1))
     End Sub
 
     <Fact>
@@ -70,6 +76,16 @@ Public Class UnitBoloTests
         Assert.EndsWith("|Dispatch|Red truck", added)
         Dim stamped = Date.Parse(added.Split("|"c)(0))
         Assert.InRange(stamped, Date.UtcNow.AddMinutes(-1), Date.UtcNow.AddMinutes(1))
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickDeletesTheBoloAndLeavesNoConnectionOpen()
+        Dim form = OpenBolos()
+        form.ListView1.Items(0).Selected = True
+        Dim doubleClick = Sub() GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.ListView1, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+        Assert.Equal(0, ConnectionsLeftOpen(Sub() Assert.Equal({"BOLO Information"}, Answering("Yes", doubleClick))))
+        Assert.Empty(form.ListView1.Items)
+        Assert.Empty(Sql("SELECT * FROM BOLOs"))
     End Sub
 
     <Theory>
