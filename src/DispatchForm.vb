@@ -14,23 +14,15 @@ Public Class DispatchForm
 
         'news feed
         Try
-        Dim updRequest = CType(WebRequest.Create("http://dispatch.example/VCAD/news.txt"), HttpWebRequest)
-        Dim updResponse = CType(updRequest.GetResponse(), HttpWebResponse)
+        Dim newsRequest = WebRequest.Create("http://dispatch.example/VCAD/news.txt")
+        Dim newsResponse = newsRequest.GetResponse()
 
-        Dim updReq = CType(WebRequest.Create("http://dispatch.example/VCAD/news.txt"), HttpWebRequest)
-        Dim updResponses = CType(updReq.GetResponse(), HttpWebResponse)
-
-        Dim updReader = New StreamReader(updResponse.GetResponseStream())
-        Dim updReaders = New StreamReader(updResponses.GetResponseStream())
-        Dim updFullResponse = updReader.ReadToEnd()
-
-        Dim updApp = Application.ProductVersion
-        Dim updFullResponses = updReaders.ReadToEnd()
-        updReader.Close()
-        updReaders.Close()
+        Dim newsReader = New StreamReader(newsResponse.GetResponseStream())
+        Dim news = newsReader.ReadToEnd()
+        newsReader.Close()
 
 
-        Label5.Text = updFullResponses
+        Label5.Text = news
         Catch ex As Exception
 
         End Try
@@ -382,23 +374,15 @@ Public Class DispatchForm
 
     Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         Try
-            Dim updRequest = CType(WebRequest.Create("http://dispatch.example/VCAD/news.txt"), HttpWebRequest)
-            Dim updResponse = CType(updRequest.GetResponse(), HttpWebResponse)
+            Dim newsRequest = WebRequest.Create("http://dispatch.example/VCAD/news.txt")
+            Dim newsResponse = newsRequest.GetResponse()
 
-            Dim updReq = CType(WebRequest.Create("http://dispatch.example/VCAD/news.txt"), HttpWebRequest)
-            Dim updResponses = CType(updReq.GetResponse(), HttpWebResponse)
-
-            Dim updReader = New StreamReader(updResponse.GetResponseStream())
-            Dim updReaders = New StreamReader(updResponses.GetResponseStream())
-            Dim updFullResponse = updReader.ReadToEnd()
-
-            Dim updApp = Application.ProductVersion
-            Dim updFullResponses = updReaders.ReadToEnd()
-            updReader.Close()
-            updReaders.Close()
+            Dim newsReader = New StreamReader(newsResponse.GetResponseStream())
+            Dim news = newsReader.ReadToEnd()
+            newsReader.Close()
 
 
-            Label5.Text = updFullResponses
+            Label5.Text = news
         Catch ex As Exception
 
         End Try
