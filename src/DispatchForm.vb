@@ -38,10 +38,6 @@ Public Class DispatchForm
         settings.CheckBox1.Checked = My.Settings.pcp
         settings.CheckBox3.Checked = My.Settings.ucdb
         settings.CheckBox4.Checked = My.Settings.uds
-
-        settings.CheckBox1.Checked = My.Settings.pcp
-        settings.CheckBox3.Checked = My.Settings.ucdb
-        settings.CheckBox4.Checked = My.Settings.uds
         settings.TextBox8.Text = My.Settings.dh
         settings.TextBox5.Text = My.Settings.dn
 
@@ -295,9 +291,6 @@ Public Class DispatchForm
     End Sub
 
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
-        settings.CheckBox1.Checked = My.Settings.pcp
-        settings.CheckBox3.Checked = My.Settings.ucdb
-        settings.CheckBox4.Checked = My.Settings.uds
         settings.CheckBox1.Checked = My.Settings.pcp
         settings.CheckBox3.Checked = My.Settings.ucdb
         settings.CheckBox4.Checked = My.Settings.uds
