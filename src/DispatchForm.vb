@@ -316,13 +316,13 @@ Public Class DispatchForm
     Private Sub ListView1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles ListView1.MouseDoubleClick
 
         Try
-            Dim SO = ListView1.SelectedItems(0).SubItems.Item(0).Text
-            Dim TMP = ListView1.SelectedItems(0).SubItems.Item(1).Text
-            Dim LOC = ListView1.SelectedItems(0).SubItems.Item(2).Text
-            Dim UNT = ListView1.SelectedItems(0).SubItems.Item(3).Text
-            Dim DTL = ListView1.SelectedItems(0).SubItems.Item(4).Text
+            Dim caseNumber = ListView1.SelectedItems(0).SubItems.Item(0).Text
+            Dim callType = ListView1.SelectedItems(0).SubItems.Item(1).Text
+            Dim timeDate = ListView1.SelectedItems(0).SubItems.Item(2).Text
+            Dim unitsInvolved = ListView1.SelectedItems(0).SubItems.Item(3).Text
+            Dim details = ListView1.SelectedItems(0).SubItems.Item(4).Text
 
-            MessageBox.Show("Time & Date Call Was Made: " & LOC & vbNewLine & vbNewLine & "Case Number: " & SO & vbNewLine & vbNewLine & "Call Type: " & TMP & vbNewLine & vbNewLine & "Units Involved: " & UNT & vbNewLine & vbNewLine & "Details: " & DTL, "Call Information", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            MessageBox.Show("Time & Date Call Was Made: " & timeDate & vbNewLine & vbNewLine & "Case Number: " & caseNumber & vbNewLine & vbNewLine & "Call Type: " & callType & vbNewLine & vbNewLine & "Units Involved: " & unitsInvolved & vbNewLine & vbNewLine & "Details: " & details, "Call Information", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         Catch ex As Exception
 
         End Try
@@ -330,13 +330,13 @@ Public Class DispatchForm
 
     Private Sub ListView2_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles ListView2.MouseDoubleClick
         Try
-            Dim SO = ListView2.SelectedItems(0).SubItems.Item(0).Text
-            Dim TMP = ListView2.SelectedItems(0).SubItems.Item(1).Text
-            Dim LOC = ListView2.SelectedItems(0).SubItems.Item(2).Text
-            Dim UNT = ListView2.SelectedItems(0).SubItems.Item(3).Text
-            Dim DTL = ListView2.SelectedItems(0).SubItems.Item(4).Text
+            Dim user = ListView2.SelectedItems(0).SubItems.Item(0).Text
+            Dim callType = ListView2.SelectedItems(0).SubItems.Item(1).Text
+            Dim timeDate = ListView2.SelectedItems(0).SubItems.Item(2).Text
+            Dim unitsInvolved = ListView2.SelectedItems(0).SubItems.Item(3).Text
+            Dim details = ListView2.SelectedItems(0).SubItems.Item(4).Text
 
-            MessageBox.Show("Time & Date Call Was Made: " & LOC & vbNewLine & vbNewLine & "Name: " & SO & vbNewLine & vbNewLine & "Call Type: " & TMP & vbNewLine & vbNewLine & "Units Involved: " & UNT & vbNewLine & vbNewLine & "Details: " & DTL, "Call Information", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            MessageBox.Show("Time & Date Call Was Made: " & timeDate & vbNewLine & vbNewLine & "Name: " & user & vbNewLine & vbNewLine & "Call Type: " & callType & vbNewLine & vbNewLine & "Units Involved: " & unitsInvolved & vbNewLine & vbNewLine & "Details: " & details, "Call Information", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         Catch ex As Exception
 
         End Try
