@@ -70,7 +70,6 @@ Public Class DispatchForm
 
             query = "SELECT * FROM publiccalls"
 
-            Dim da As New MySqlDataAdapter
             Dim cmd As MySqlCommand
 
             cmd = New MySqlCommand
@@ -78,7 +77,6 @@ Public Class DispatchForm
             cmd.CommandText = query
             cmd.Connection = conn
 
-            da.SelectCommand = cmd
             reader = cmd.ExecuteReader
             ListView2.Items.Clear()
 
@@ -114,7 +112,6 @@ Public Class DispatchForm
 
                 query = "SELECT * FROM Calls"
 
-                Dim da As New MySqlDataAdapter
                 Dim cmd As MySqlCommand
 
                 cmd = New MySqlCommand
@@ -122,7 +119,6 @@ Public Class DispatchForm
                 cmd.CommandText = query
                 cmd.Connection = conn
 
-                da.SelectCommand = cmd
                 reader = cmd.ExecuteReader
                 ListView1.Items.Clear()
 
@@ -172,7 +168,6 @@ Public Class DispatchForm
 
             query = "SELECT * FROM publiccalls"
 
-            Dim da As New MySqlDataAdapter
             Dim cmd As MySqlCommand
 
             cmd = New MySqlCommand
@@ -180,7 +175,6 @@ Public Class DispatchForm
             cmd.CommandText = query
             cmd.Connection = conn
 
-            da.SelectCommand = cmd
             reader = cmd.ExecuteReader
             ListView2.Items.Clear()
 
@@ -221,7 +215,6 @@ Public Class DispatchForm
 
                     query = "SELECT * FROM Calls"
 
-                    Dim da As New MySqlDataAdapter
                     Dim cmd As MySqlCommand
 
                     cmd = New MySqlCommand
@@ -229,7 +222,6 @@ Public Class DispatchForm
                     cmd.CommandText = query
                     cmd.Connection = conn
 
-                    da.SelectCommand = cmd
                     reader = cmd.ExecuteReader
                     ListView1.Items.Clear()
 

@@ -4,7 +4,6 @@ Public Class bolos
     Private Sub Bolos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Using MyConn As New MySqlConnection
-            Dim MyDA As New MySqlDataAdapter
             Dim MySQLSelect As String
             Dim MyCommand As New MySqlCommand
             Dim MyReader As MySqlDataReader
@@ -15,7 +14,6 @@ Public Class bolos
             MyConn.Open()
             MyCommand.CommandText = MySQLSelect
             MyCommand.Connection = MyConn
-            MyDA.SelectCommand = MyCommand
             MyReader = MyCommand.ExecuteReader()
 
             ' The list is cleared before filling so that each refresh replaces the rows instead of
@@ -47,7 +45,6 @@ Public Class bolos
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Try
             Using MyConn As New MySqlConnection
-            Dim MyDA As New MySqlDataAdapter
             Dim MySQLSelect As String
             Dim MyCommand As New MySqlCommand
             Dim MyReader As MySqlDataReader
@@ -56,7 +53,6 @@ Public Class bolos
             MyConn.Open()
             MyCommand.CommandText = MySQLSelect
             MyCommand.Connection = MyConn
-            MyDA.SelectCommand = MyCommand
             MyReader = MyCommand.ExecuteReader()
 
             ListView1.Items.Clear()
@@ -84,7 +80,6 @@ Public Class bolos
                 TextBox1.Text = ""
             Else
                 Using MyConn As New MySqlConnection
-                Dim MyDA As New MySqlDataAdapter
                 Dim MySQLSelect As String
                 Dim MyCommand As New MySqlCommand
                 Dim MyReader As MySqlDataReader
@@ -100,7 +95,6 @@ Public Class bolos
                 MyCommand.Parameters.AddWithValue("@time", ListView1.SelectedItems(0).SubItems(0).Text)
                 MyCommand.Parameters.AddWithValue("@issuedby", ListView1.SelectedItems(0).SubItems(1).Text)
                 MyCommand.Connection = MyConn
-                MyDA.SelectCommand = MyCommand
                 MyReader = MyCommand.ExecuteReader()
                 End Using
 
@@ -137,7 +131,6 @@ Public Class bolos
             If MessageBox.Show("Time & Date BOLO Was issued: " & time & vbNewLine & vbNewLine & "BOLO Issued By: " & issuedby & vbNewLine & vbNewLine & "Details Of BOLO: " & details & vbNewLine & vbNewLine & "To delete this BOLO, Click YES, Otherwise, Click NO.", "BOLO Information", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
 
                 Using MyConn As New MySqlConnection
-                Dim MyDA As New MySqlDataAdapter
                 Dim MySQLSelect As String
                 Dim MyCommand As New MySqlCommand
                 Dim MyReader As MySqlDataReader
@@ -152,7 +145,6 @@ Public Class bolos
                 MyCommand.Parameters.AddWithValue("@time", time)
                 MyCommand.Parameters.AddWithValue("@issuedby", issuedby)
                 MyCommand.Connection = MyConn
-                MyDA.SelectCommand = MyCommand
                 MyReader = MyCommand.ExecuteReader()
                 End Using
 

@@ -25,7 +25,6 @@ Public Class newcall
             If settings.CheckBox3.Checked = True Then
                 If settings.CheckBox1.Checked = True Then
                     Using conn As New MySql.Data.MySqlClient.MySqlConnection
-                    Dim myAdapter2 As New MySql.Data.MySqlClient.MySqlDataAdapter
                     Dim mySelectQuery2 As String
                     Dim myCommand2 As New MySql.Data.MySqlClient.MySqlCommand
                     Dim myReader2 As MySql.Data.MySqlClient.MySqlDataReader
@@ -42,14 +41,12 @@ Public Class newcall
                     myCommand2.Parameters.AddWithValue("@UnitsInvolved", TextBox2.Text)
                     myCommand2.Parameters.AddWithValue("@Details", TextBox3.Text)
                     myCommand2.Connection = conn
-                    myAdapter2.SelectCommand = myCommand2
                     myReader2 = myCommand2.ExecuteReader
                     myReader2.Close()
                     conn.Close()
                     End Using
 
                     Using conn2 As New MySql.Data.MySqlClient.MySqlConnection
-                    Dim myAdapter As New MySql.Data.MySqlClient.MySqlDataAdapter
                     Dim mySelectQuery As String
                     Dim myCommand As New MySql.Data.MySqlClient.MySqlCommand
                     Dim myReader As MySql.Data.MySqlClient.MySqlDataReader
@@ -64,14 +61,12 @@ Public Class newcall
                     myCommand.Parameters.AddWithValue("@UnitsInvolved", TextBox2.Text)
                     myCommand.Parameters.AddWithValue("@Details", TextBox3.Text)
                     myCommand.Connection = conn2
-                    myAdapter.SelectCommand = myCommand
                     myReader = myCommand.ExecuteReader
                     myReader.Close()
                     conn2.Close()
                     End Using
                 Else
                     Using conn As New MySql.Data.MySqlClient.MySqlConnection
-                    Dim myAdapter2 As New MySql.Data.MySqlClient.MySqlDataAdapter
                     Dim mySelectQuery2 As String
                     Dim myCommand2 As New MySql.Data.MySqlClient.MySqlCommand
                     Dim myReader2 As MySql.Data.MySqlClient.MySqlDataReader
@@ -85,7 +80,6 @@ Public Class newcall
                     myCommand2.Parameters.AddWithValue("@UnitsInvolved", TextBox2.Text)
                     myCommand2.Parameters.AddWithValue("@Details", TextBox3.Text)
                     myCommand2.Connection = conn
-                    myAdapter2.SelectCommand = myCommand2
                     myReader2 = myCommand2.ExecuteReader
                     myReader2.Close()
                     conn.Close()
@@ -93,7 +87,6 @@ Public Class newcall
                 End If
             Else
                 Using conn2 As New MySql.Data.MySqlClient.MySqlConnection
-                Dim myAdapter As New MySql.Data.MySqlClient.MySqlDataAdapter
                 Dim mySelectQuery As String
                 Dim myCommand As New MySql.Data.MySqlClient.MySqlCommand
                 Dim myReader As MySql.Data.MySqlClient.MySqlDataReader
@@ -107,7 +100,6 @@ Public Class newcall
                 myCommand.Parameters.AddWithValue("@UnitsInvolved", TextBox2.Text)
                 myCommand.Parameters.AddWithValue("@Details", TextBox3.Text)
                 myCommand.Connection = conn2
-                myAdapter.SelectCommand = myCommand
                 myReader = myCommand.ExecuteReader
                 myReader.Close()
                 conn2.Close()

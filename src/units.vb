@@ -45,14 +45,12 @@ Public Class units
             'provide variables for reading from and entering into database MUST BE SQL DATABSE  from connection 
             Query = "SELECT * FROM  Units"
             Dim reader As MySqlDataReader
-            Dim adapter As New MySqlDataAdapter
             Dim command As New MySqlCommand
 
 
             'FOLLOWING COMANDS ASSIGNDATA COMMAND PREPARED
             command.CommandText = Query
             command.Connection = mysqlconn
-            adapter.SelectCommand = command
 
             'WE CALL DATABASE QUERY AND RETURN THE VALUES AS DATA COMMAND
             reader = command.ExecuteReader
