@@ -80,15 +80,15 @@ Public Class bolos
                 TextBox1.Text = ""
             Else
                 Using MyConn As New MySqlConnection
-                Dim MySQLSelect As String
+                Dim MySQLDelete As String
                 Dim MyCommand As New MySqlCommand
                 Dim MyReader As MySqlDataReader
                 MyConn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
                 ' Matches the selected row's time, issuer and details, and deletes that one row.
-                MySQLSelect = "DELETE FROM BOLOs WHERE TimeDate = @time AND IssuedBy = @issuedby AND Details = @details LIMIT 1"
+                MySQLDelete = "DELETE FROM BOLOs WHERE TimeDate = @time AND IssuedBy = @issuedby AND Details = @details LIMIT 1"
                 MyConn.Open()
 
-                MyCommand.CommandText = MySQLSelect
+                MyCommand.CommandText = MySQLDelete
                 ' TextBox1 is hidden and holds the Details of the selected row, copied there when
                 ' the selection changes.
                 MyCommand.Parameters.AddWithValue("@details", TextBox1.Text)
@@ -131,14 +131,14 @@ Public Class bolos
             If MessageBox.Show("Time & Date BOLO Was issued: " & time & vbNewLine & vbNewLine & "BOLO Issued By: " & issuedby & vbNewLine & vbNewLine & "Details Of BOLO: " & details & vbNewLine & vbNewLine & "To delete this BOLO, Click YES, Otherwise, Click NO.", "BOLO Information", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
 
                 Using MyConn As New MySqlConnection
-                Dim MySQLSelect As String
+                Dim MySQLDelete As String
                 Dim MyCommand As New MySqlCommand
                 Dim MyReader As MySqlDataReader
                 MyConn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
-                MySQLSelect = "DELETE FROM BOLOs WHERE TimeDate = @time AND IssuedBy = @issuedby AND Details = @details LIMIT 1"
+                MySQLDelete = "DELETE FROM BOLOs WHERE TimeDate = @time AND IssuedBy = @issuedby AND Details = @details LIMIT 1"
                 MyConn.Open()
 
-                MyCommand.CommandText = MySQLSelect
+                MyCommand.CommandText = MySQLDelete
                 ' TextBox1 was set when the row was selected before the double-click, so it holds
                 ' that row's details.
                 MyCommand.Parameters.AddWithValue("@details", TextBox1.Text)

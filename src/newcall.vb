@@ -25,15 +25,15 @@ Public Class newcall
             If settings.CheckBox3.Checked = True Then
                 If settings.CheckBox1.Checked = True Then
                     Using conn As New MySql.Data.MySqlClient.MySqlConnection
-                    Dim mySelectQuery2 As String
+                    Dim myInsertQuery2 As String
                     Dim myCommand2 As New MySql.Data.MySqlClient.MySqlCommand
                     Dim myReader2 As MySql.Data.MySqlClient.MySqlDataReader
                     ' Server, user, password and database come from settings TextBox8, 7, 6 and 5,
                     ' in that order.
                     conn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
                     conn.Open()
-                    mySelectQuery2 = "INSERT INTO Calls (CaseNumber, CallType, TimeDate, UnitsInvolved, Details)VALUES (@CaseNumber, @CallType, @TimeDate, @UnitsInvolved, @Details)"
-                    myCommand2.CommandText = mySelectQuery2
+                    myInsertQuery2 = "INSERT INTO Calls (CaseNumber, CallType, TimeDate, UnitsInvolved, Details)VALUES (@CaseNumber, @CallType, @TimeDate, @UnitsInvolved, @Details)"
+                    myCommand2.CommandText = myInsertQuery2
                     myCommand2.Parameters.AddWithValue("@CaseNumber", TextBox4.Text)
                     myCommand2.Parameters.AddWithValue("@CallType", TextBox1.Text)
                     ' TimeDate is the label's text, the GMT time that load and each tick put there.
@@ -47,13 +47,13 @@ Public Class newcall
                     End Using
 
                     Using conn2 As New MySql.Data.MySqlClient.MySqlConnection
-                    Dim mySelectQuery As String
+                    Dim myInsertQuery As String
                     Dim myCommand As New MySql.Data.MySqlClient.MySqlCommand
                     Dim myReader As MySql.Data.MySqlClient.MySqlDataReader
                     conn2.ConnectionString = "server=" & My.Settings.pdh & ";userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
                     conn2.Open()
-                    mySelectQuery = "INSERT INTO publiccalls (User, CallType, TimeDate, UnitsInvolved, Details)VALUES (@User, @CallType, @TimeDate, @UnitsInvolved, @Details)"
-                    myCommand.CommandText = mySelectQuery
+                    myInsertQuery = "INSERT INTO publiccalls (User, CallType, TimeDate, UnitsInvolved, Details)VALUES (@User, @CallType, @TimeDate, @UnitsInvolved, @Details)"
+                    myCommand.CommandText = myInsertQuery
                     ' The public row has no case number. It carries DispatchForm.Label1's text as User.
                     myCommand.Parameters.AddWithValue("@User", DispatchForm.Label1.Text)
                     myCommand.Parameters.AddWithValue("@CallType", TextBox1.Text)
@@ -67,13 +67,13 @@ Public Class newcall
                     End Using
                 Else
                     Using conn As New MySql.Data.MySqlClient.MySqlConnection
-                    Dim mySelectQuery2 As String
+                    Dim myInsertQuery2 As String
                     Dim myCommand2 As New MySql.Data.MySqlClient.MySqlCommand
                     Dim myReader2 As MySql.Data.MySqlClient.MySqlDataReader
                     conn.ConnectionString = "server=" & settings.TextBox8.Text & ";userid=" & settings.TextBox7.Text & ";password=" & settings.TextBox6.Text & ";database=" & settings.TextBox5.Text & ""
                     conn.Open()
-                    mySelectQuery2 = "INSERT INTO Calls (CaseNumber, CallType, TimeDate, UnitsInvolved, Details)VALUES (@CaseNumber, @CallType, @TimeDate, @UnitsInvolved, @Details)"
-                    myCommand2.CommandText = mySelectQuery2
+                    myInsertQuery2 = "INSERT INTO Calls (CaseNumber, CallType, TimeDate, UnitsInvolved, Details)VALUES (@CaseNumber, @CallType, @TimeDate, @UnitsInvolved, @Details)"
+                    myCommand2.CommandText = myInsertQuery2
                     myCommand2.Parameters.AddWithValue("@CaseNumber", TextBox4.Text)
                     myCommand2.Parameters.AddWithValue("@CallType", TextBox1.Text)
                     myCommand2.Parameters.AddWithValue("@TimeDate", Label5.Text)
@@ -87,13 +87,13 @@ Public Class newcall
                 End If
             Else
                 Using conn2 As New MySql.Data.MySqlClient.MySqlConnection
-                Dim mySelectQuery As String
+                Dim myInsertQuery As String
                 Dim myCommand As New MySql.Data.MySqlClient.MySqlCommand
                 Dim myReader As MySql.Data.MySqlClient.MySqlDataReader
                 conn2.ConnectionString = "server=" & My.Settings.pdh & ";userid=vcad;password=YOUR_DB_PASSWORD;database=vcad"
                 conn2.Open()
-                mySelectQuery = "INSERT INTO publiccalls (User, CallType, TimeDate, UnitsInvolved, Details)VALUES (@User, @CallType, @TimeDate, @UnitsInvolved, @Details)"
-                myCommand.CommandText = mySelectQuery
+                myInsertQuery = "INSERT INTO publiccalls (User, CallType, TimeDate, UnitsInvolved, Details)VALUES (@User, @CallType, @TimeDate, @UnitsInvolved, @Details)"
+                myCommand.CommandText = myInsertQuery
                 myCommand.Parameters.AddWithValue("@User", DispatchForm.Label1.Text)
                 myCommand.Parameters.AddWithValue("@CallType", TextBox1.Text)
                 myCommand.Parameters.AddWithValue("@TimeDate", Label5.Text)
