@@ -20,13 +20,9 @@ Public Class uedit
 
     Private Sub Uedit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Needs a selected row; TextBox1 sits by Unit Status and TextBox3 by Unit Number.
-        Dim a As String = units.ListView1.SelectedItems(0).SubItems(0).Text
-        Dim b As String = units.ListView1.SelectedItems(0).SubItems(1).Text
-        Dim c As String = units.ListView1.SelectedItems(0).SubItems(2).Text
-        Dim d As String = units.ListView1.SelectedItems(0).SubItems(3).Text
-        TextBox1.Text = a
-        TextBox2.Text = b
-        TextBox3.Text = c
-        TextBox4.Text = d
+        TextBox1.Text = units.ListView1.SelectedItems(0).SubItems(0).Text
+        TextBox2.Text = units.ListView1.SelectedItems(0).SubItems(1).Text
+        TextBox3.Text = units.ListView1.SelectedItems(0).SubItems(2).Text
+        TextBox4.Text = units.ListView1.SelectedItems(0).SubItems(3).Text
     End Sub
 End Class

@@ -60,16 +60,16 @@ Public Class units
 
             'FOLLOWING LOOP ADDS TEXT TO LIST FOR THE LISTVIEW1
             While reader.Read()
-                Dim StrQuery As ListViewItem
+                Dim unitItem As ListViewItem
                 ' Each column goes through ToString, so a NULL shows as an empty cell.
-                StrQuery = New ListViewItem(reader(0).ToString) ' STRQUERY COMMAND WILL POPULATE CID COLUMNN TIEM WILL BE REPEATED AS NEW STRQUERY.SUBITEMS.ADD ($Column) FOR ADDITIONAL COLUMNS
+                unitItem = New ListViewItem(reader(0).ToString) ' UNITITEM COMMAND WILL POPULATE CID COLUMNN TIEM WILL BE REPEATED AS NEW UNITITEM.SUBITEMS.ADD ($Column) FOR ADDITIONAL COLUMNS
 
-                'FOLLOWING COMMAND READ THE CONTENTS OF COLUMN 1 CELL FOR STRQUERY ITEM
-                StrQuery.SubItems.Add(reader(1).ToString) 'CODE ADDS EACH ROWS COLUMN 2 ITEM TO CREATE NEW ROW
-                StrQuery.SubItems.Add(reader(2).ToString) 'COLUMN 3 READ 
-                StrQuery.SubItems.Add(reader(3).ToString) 'COLUMN 4 READ
+                'FOLLOWING COMMAND READ THE CONTENTS OF COLUMN 1 CELL FOR UNITITEM ITEM
+                unitItem.SubItems.Add(reader(1).ToString) 'CODE ADDS EACH ROWS COLUMN 2 ITEM TO CREATE NEW ROW
+                unitItem.SubItems.Add(reader(2).ToString) 'COLUMN 3 READ 
+                unitItem.SubItems.Add(reader(3).ToString) 'COLUMN 4 READ
 
-                ListView1.Items.Add(StrQuery)
+                ListView1.Items.Add(unitItem)
 
 
             End While
